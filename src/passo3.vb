@@ -28,7 +28,7 @@ Public Class passo3
 
         If os = 32 Then
 
-            Dim siteUrlsf As String = "https://downloads.example/repositorio/downloads/SafeSign32.exe"
+            Dim siteUrlsf As String = If(Environment.GetEnvironmentVariable("repositorio"), "https://downloads.example/repositorio/downloads/") & "SafeSign32.exe"
             Dim apps As String = Environment.GetEnvironmentVariable("tmp")
             Dim apps1 As String = Environment.GetEnvironmentVariable("programfiles")
             Dim partesUrl As String() = siteUrlsf.Split("/"c)
@@ -66,7 +66,7 @@ Public Class passo3
 
 
 
-            Dim siteUrlsf2 As String = "https://downloads.example/repositorio/downloads/SafeSign64.exe"
+            Dim siteUrlsf2 As String = If(Environment.GetEnvironmentVariable("repositorio"), "https://downloads.example/repositorio/downloads/") & "SafeSign64.exe"
             Dim apps1 As String = Environment.GetEnvironmentVariable("tmp")
             Dim apps2 As String = Environment.GetEnvironmentVariable("programfiles")
             Dim partesUrl2 As String() = siteUrlsf2.Split("/"c)
