@@ -1,14 +1,13 @@
 Public Class passo2
 
     ''' <summary>
-    ''' Reports the process, not the OS: IntPtr.Size is 8 in a 64-bit process and 4 in a 32-bit one,
-    ''' so a 32-bit build on 64-bit Windows returns 32.
+    ''' Reports the OS, not the process: a 32-bit build on 64-bit Windows returns 64 too.
     ''' </summary>
     Function GetWindowsRunningMode() As Integer
-        'Determines current run mode of the application, either 32-bit or 64-bit.
+        'Determines current run mode of Windows, either 32-bit or 64-bit.
 
-        If IntPtr.Size = 8 Then
-            'Running as 64-bit process
+        If Environment.Is64BitOperatingSystem Then
+            'Running on 64-bit Windows
             Return 64
         ElseIf IntPtr.Size = 4 Then
             'Running as 32-bit process

@@ -42,6 +42,7 @@ Public Class passo3
             If Directory.Exists(apps) = False Then
                 MessageBox.Show("Erro no URL, por favor, contacte a PrideLix", "Erro", MessageBoxButtons.OK,   _
         MessageBoxIcon.Error)
+                client.Dispose()
                 Exit Sub
             Else
 
@@ -50,7 +51,9 @@ Public Class passo3
                     client.DownloadFileAsync(New Uri(siteUrlsf), apps & "\" & fileNamesf)
                     _Downloader.DownloadFileWithProgress(siteUrlsf, fileNamesf)
 
-                    Thread.Sleep(10000)
+                    Do While client.IsBusy                                                   'wait for the whole file
+                        Application.DoEvents()
+                    Loop
 
                     Process.Start(apps & "\" & fileNamesf).WaitForExit()                     'after download run file
                     Shell(apps1 & "\A.E.T. Europe B.V\SafeSign\tokencontrol.exe", AppWinStyle.MaximizedFocus)
@@ -59,6 +62,7 @@ Public Class passo3
                     MessageBox.Show("Erro: " & ex.Message)
 
                 End Try
+                client.Dispose()
             End If
 
         ElseIf os = 64 Then
@@ -80,6 +84,7 @@ Public Class passo3
             If Directory.Exists(apps1) = False Then
                 MessageBox.Show("Erro no URL, por favor, contacte a PrideLix", "Erro", MessageBoxButtons.OK,   _
         MessageBoxIcon.Error)
+                client2.Dispose()
                 Exit Sub
             Else
 
@@ -89,7 +94,9 @@ Public Class passo3
                     client2.DownloadFileAsync(New Uri(siteUrlsf2), apps1 & "\" & fileNamesf2)
                     _Downloader.DownloadFileWithProgress(siteUrlsf2, fileNamesf2)
 
-                    Thread.Sleep(10000)
+                    Do While client2.IsBusy                                                  'wait for the whole file
+                        Application.DoEvents()
+                    Loop
 
                     Process.Start(apps1 & "\" & fileNamesf2).WaitForExit()                   'after download run file
                     Shell(apps2 & "\A.E.T. Europe B.V\SafeSign\tokencontrol.exe", AppWinStyle.MaximizedFocus)
@@ -98,6 +105,7 @@ Public Class passo3
                     MessageBox.Show("Erro: " & ex.Message)
 
                 End Try
+                client2.Dispose()
 
             End If
 

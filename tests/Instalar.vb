@@ -1,12 +1,13 @@
 ''' <summary>
-''' Job 5, passo3's "Instalar", against the stand-in server that run.sh starts (its address in
-''' repositorio), and the WebFileDownloader rules that it rests on.
+''' Job 5, passo3's "Instalar", with the installers of the stand-in server that run.sh starts (its
+''' address in repositorio), and the WebFileDownloader rules that it rests on.
 ''' </summary>
 Public Class Instalar
     Implements IDisposable
 
     Private ReadOnly pasta As String = IO.Path.Combine(IO.Path.GetTempPath(), IO.Path.GetRandomFileName())
     Private ReadOnly repositorio As String = Environment.GetEnvironmentVariable("repositorio")
+    Private ReadOnly servidor As New Net.HttpListener
 
     Public Sub New()
         IO.Directory.CreateDirectory(IO.Path.Combine(pasta, "tmp"))
@@ -16,23 +17,53 @@ Public Class Instalar
 
     Public Sub Dispose() Implements IDisposable.Dispose
         Environment.SetEnvironmentVariable("repositorio", repositorio)
+        servidor.Close()
         Call New Passos().Dispose()
     End Sub
 
-    <Fact>
-    Public Sub Install_DownloadsRunsTheInstallerForOsAndStartsTokencontrol()
-        os = 64
+    <Theory>
+    <InlineData(32)>
+    <InlineData(64)>
+    Public Sub Install_DownloadsRunsTheInstallerForOsAndStartsTokencontrol(bits As Integer)
+        os = bits
+        ' A slow connection for passo3's WebClient download into tmp: its rest comes 12 s after
+        ' WebFileDownloader's copy (in the working folder, opened once its answer starts) is whole.
+        Dim instalador = New Net.WebClient().DownloadData(repositorio & "SafeSign" & bits & ".exe")
+        Dim copia = "SafeSign" & bits & ".exe", pedidos As Integer, copiaPrimeiro As Boolean
+        IO.File.Delete(copia)
+        servidor.Prefixes.Add("http://127.0.0.1:8766/")
+        servidor.Start()
+        Dim servir = Sub()
+                         Dim resposta = servidor.GetContext().Response
+                         resposta.ContentLength64 = instalador.Length
+                         resposta.KeepAlive = False
+                         If Threading.Interlocked.Increment(pedidos) = 1 Then
+                             resposta.OutputStream.Write(instalador, 0, 4096)
+                             Threading.Thread.Sleep(1000)
+                             copiaPrimeiro = IO.File.Exists(copia)
+                             If Not copiaPrimeiro Then Threading.Thread.Sleep(12000)
+                         Else
+                             Threading.Thread.Sleep(1500)
+                             If copiaPrimeiro Then Threading.Thread.Sleep(12000)
+                             resposta.OutputStream.Write(instalador, 0, 4096)
+                         End If
+                         resposta.OutputStream.Write(instalador, 4096, instalador.Length - 4096)
+                         resposta.Close()
+                     End Sub
+        Dim lentos = {Threading.Tasks.Task.Run(servir), Threading.Tasks.Task.Run(servir)}
+        Environment.SetEnvironmentVariable("repositorio", "http://127.0.0.1:8766/")
         Dim passo3 = Forms.passo3
         passo3.Show()
         Assert.Empty(Passos.Responder(DialogResult.OK, Sub() passo3.btnanterior3.PerformClick()))
-        Assert.Equal(New Net.WebClient().DownloadData(repositorio & "SafeSign64.exe"), IO.File.ReadAllBytes(IO.Path.Combine(pasta, "tmp", "SafeSign64.exe")))
+        Threading.Tasks.Task.WaitAll(lentos)
+        Assert.Equal(instalador, IO.File.ReadAllBytes(IO.Path.Combine(pasta, "tmp", "SafeSign" & bits & ".exe")))
         Assert.Matches("^\S+ \S+ de \S+ \S+ baixado$", passo3.lblProgress.Text)
         Dim registo = IO.Path.Combine(pasta, "programfiles", "A.E.T. Europe B.V", "SafeSign", "registo.txt")
         For espera = 1 To 100
             If IO.File.ReadAllLines(registo).Length = 2 Then Exit For
             Threading.Thread.Sleep(100)
         Next
-        Assert.Equal({"SafeSign64.exe", "tokencontrol.exe"}, IO.File.ReadAllLines(registo))
+        Assert.Equal({"SafeSign" & bits & ".exe", "tokencontrol.exe"}, IO.File.ReadAllLines(registo))
         Assert.True(passo3.IsDisposed)
     End Sub
 

@@ -45,8 +45,8 @@ Public Class Passos
     Public Sub Detect_Passo2ShowsSystemAndBitsAndSetsOs()
         Forms.passo2.Show()
         Assert.Equal(New Microsoft.VisualBasic.Devices.ComputerInfo().OSFullName, Forms.passo2.lblPlatform.Text)
-        Assert.Equal(IntPtr.Size * 8 & " bits", Forms.passo2.lblOSVersion.Text)
-        Assert.Equal(IntPtr.Size * 8, os)
+        Assert.Equal(If(Environment.Is64BitOperatingSystem, 64, 32) & " bits", Forms.passo2.lblOSVersion.Text)
+        Assert.Equal(If(Environment.Is64BitOperatingSystem, 64, 32), os)
     End Sub
 
     <Fact>
