@@ -26,7 +26,7 @@ Partial Class passo3
         Me.Label4 = New System.Windows.Forms.Label
         Me.Label1 = New System.Windows.Forms.Label
         Me.Button1 = New System.Windows.Forms.Button
-        Me.btnanterior3 = New System.Windows.Forms.Button
+        Me.btninstalar3 = New System.Windows.Forms.Button
         Me.ProgressBar1 = New System.Windows.Forms.ProgressBar
         Me.lblProgress = New System.Windows.Forms.Label
         Me.Label2 = New System.Windows.Forms.Label
@@ -64,16 +64,16 @@ Partial Class passo3
         Me.Button1.Text = "Cancelar"
         Me.Button1.UseVisualStyleBackColor = False
         '
-        'btnanterior3
+        'btninstalar3
         '
-        Me.btnanterior3.BackColor = System.Drawing.Color.Transparent
-        Me.btnanterior3.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.btnanterior3.Location = New System.Drawing.Point(375, 306)
-        Me.btnanterior3.Name = "btnanterior3"
-        Me.btnanterior3.Size = New System.Drawing.Size(73, 27)
-        Me.btnanterior3.TabIndex = 18
-        Me.btnanterior3.Text = "Instalar"
-        Me.btnanterior3.UseVisualStyleBackColor = False
+        Me.btninstalar3.BackColor = System.Drawing.Color.Transparent
+        Me.btninstalar3.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.btninstalar3.Location = New System.Drawing.Point(375, 306)
+        Me.btninstalar3.Name = "btninstalar3"
+        Me.btninstalar3.Size = New System.Drawing.Size(73, 27)
+        Me.btninstalar3.TabIndex = 18
+        Me.btninstalar3.Text = "Instalar"
+        Me.btninstalar3.UseVisualStyleBackColor = False
         '
         'ProgressBar1
         '
@@ -116,7 +116,7 @@ Partial Class passo3
         Me.Controls.Add(Me.lblProgress)
         Me.Controls.Add(Me.ProgressBar1)
         Me.Controls.Add(Me.Button1)
-        Me.Controls.Add(Me.btnanterior3)
+        Me.Controls.Add(Me.btninstalar3)
         Me.Controls.Add(Me.Label4)
         Me.Controls.Add(Me.Label1)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.Fixed3D
@@ -129,7 +129,7 @@ Partial Class passo3
     Friend WithEvents Label4 As System.Windows.Forms.Label
     Friend WithEvents Label1 As System.Windows.Forms.Label
     Friend WithEvents Button1 As System.Windows.Forms.Button
-    Friend WithEvents btnanterior3 As System.Windows.Forms.Button
+    Friend WithEvents btninstalar3 As System.Windows.Forms.Button
     Friend WithEvents ProgressBar1 As System.Windows.Forms.ProgressBar
     Friend WithEvents lblProgress As System.Windows.Forms.Label
     Friend WithEvents Label2 As System.Windows.Forms.Label

@@ -22,7 +22,7 @@ Public Class passo3
     End Sub
 
 
-    Private Sub btnanterior3_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnanterior3.Click
+    Private Sub btninstalar3_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btninstalar3.Click
 
         '==========================================code adicionado para download 32 bits
 
@@ -36,7 +36,7 @@ Public Class passo3
             Dim client As New WebClient()
 
             AddHandler client.DownloadProgressChanged, AddressOf ShowDownloadProgress
-            btnanterior3.Enabled = False
+            btninstalar3.Enabled = False
 
 
             If Directory.Exists(apps) = False Then
@@ -78,7 +78,7 @@ Public Class passo3
             Dim client2 As New WebClient()
 
             AddHandler client2.DownloadProgressChanged, AddressOf ShowDownloadProgress
-            btnanterior3.Enabled = False
+            btninstalar3.Enabled = False
 
 
             If Directory.Exists(apps1) = False Then

@@ -54,7 +54,7 @@ Public Class Instalar
         Environment.SetEnvironmentVariable("repositorio", "http://127.0.0.1:8766/")
         Dim passo3 = Forms.passo3
         passo3.Show()
-        Assert.Empty(Passos.Responder(DialogResult.OK, Sub() passo3.btnanterior3.PerformClick()))
+        Assert.Empty(Passos.Responder(DialogResult.OK, Sub() passo3.btninstalar3.PerformClick()))
         Threading.Tasks.Task.WaitAll(lentos)
         Assert.Equal(instalador, IO.File.ReadAllBytes(IO.Path.Combine(pasta, "tmp", "SafeSign" & bits & ".exe")))
         Assert.Matches("^\S+ \S+ de \S+ \S+ baixado$", passo3.lblProgress.Text)
@@ -73,13 +73,13 @@ Public Class Instalar
         Environment.SetEnvironmentVariable("tmp", IO.Path.Combine(pasta, "nenhuma"))
         Dim passo3 = Forms.passo3
         passo3.Show()
-        Assert.Equal({"Erro no URL, por favor, contacte a PrideLix"}, Passos.Responder(DialogResult.OK, Sub() passo3.btnanterior3.PerformClick()))
+        Assert.Equal({"Erro no URL, por favor, contacte a PrideLix"}, Passos.Responder(DialogResult.OK, Sub() passo3.btninstalar3.PerformClick()))
         Assert.False(passo3.IsDisposed)
         Forms.passo3 = Nothing
         Environment.SetEnvironmentVariable("tmp", IO.Path.Combine(pasta, "tmp"))
         Environment.SetEnvironmentVariable("repositorio", repositorio & "nenhum/")
         Forms.passo3.Show()
-        Dim textos = Passos.Responder(DialogResult.OK, Sub() Forms.passo3.btnanterior3.PerformClick())
+        Dim textos = Passos.Responder(DialogResult.OK, Sub() Forms.passo3.btninstalar3.PerformClick())
         Assert.StartsWith("Erro: ", Assert.Single(textos))
     End Sub
 
