@@ -58,7 +58,7 @@ Public Class passo2
         Me.Hide()
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btncancelar2.Click
+    Private Sub btncancelar2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btncancelar2.Click
         Dim reply = MessageBox.Show("Pretende sair do Assistente de Instalação?", "Assistente de Instalação", MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button1)
         If reply = Windows.Forms.DialogResult.Yes Then
             Me.Close()

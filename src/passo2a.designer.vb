@@ -23,24 +23,24 @@ Partial Class passo2a
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(passo2a))
-        Me.Button1 = New System.Windows.Forms.Button
+        Me.btncancelar2a = New System.Windows.Forms.Button
         Me.btn64bits = New System.Windows.Forms.Button
         Me.btn32bits = New System.Windows.Forms.Button
         Me.Label1 = New System.Windows.Forms.Label
         Me.btnanterior2a = New System.Windows.Forms.Button
-        Me.btnseguinte2 = New System.Windows.Forms.Button
+        Me.btnseguinte2a = New System.Windows.Forms.Button
         Me.SuspendLayout()
         '
-        'Button1
+        'btncancelar2a
         '
-        Me.Button1.BackColor = System.Drawing.Color.Transparent
-        Me.Button1.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Button1.Location = New System.Drawing.Point(461, 306)
-        Me.Button1.Name = "Button1"
-        Me.Button1.Size = New System.Drawing.Size(73, 27)
-        Me.Button1.TabIndex = 8
-        Me.Button1.Text = "Cancelar"
-        Me.Button1.UseVisualStyleBackColor = False
+        Me.btncancelar2a.BackColor = System.Drawing.Color.Transparent
+        Me.btncancelar2a.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.btncancelar2a.Location = New System.Drawing.Point(461, 306)
+        Me.btncancelar2a.Name = "btncancelar2a"
+        Me.btncancelar2a.Size = New System.Drawing.Size(73, 27)
+        Me.btncancelar2a.TabIndex = 8
+        Me.btncancelar2a.Text = "Cancelar"
+        Me.btncancelar2a.UseVisualStyleBackColor = False
         '
         'btn64bits
         '
@@ -88,16 +88,16 @@ Partial Class passo2a
         Me.btnanterior2a.Text = "<< Anterior"
         Me.btnanterior2a.UseVisualStyleBackColor = False
         '
-        'btnseguinte2
+        'btnseguinte2a
         '
-        Me.btnseguinte2.BackColor = System.Drawing.Color.Transparent
-        Me.btnseguinte2.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.btnseguinte2.Location = New System.Drawing.Point(377, 306)
-        Me.btnseguinte2.Name = "btnseguinte2"
-        Me.btnseguinte2.Size = New System.Drawing.Size(73, 27)
-        Me.btnseguinte2.TabIndex = 6
-        Me.btnseguinte2.Text = "Próximo >>"
-        Me.btnseguinte2.UseVisualStyleBackColor = False
+        Me.btnseguinte2a.BackColor = System.Drawing.Color.Transparent
+        Me.btnseguinte2a.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.btnseguinte2a.Location = New System.Drawing.Point(377, 306)
+        Me.btnseguinte2a.Name = "btnseguinte2a"
+        Me.btnseguinte2a.Size = New System.Drawing.Size(73, 27)
+        Me.btnseguinte2a.TabIndex = 6
+        Me.btnseguinte2a.Text = "Próximo >>"
+        Me.btnseguinte2a.UseVisualStyleBackColor = False
         '
         'passo2a
         '
@@ -107,12 +107,12 @@ Partial Class passo2a
         Me.BackColor = System.Drawing.SystemColors.HighlightText
         Me.ClientSize = New System.Drawing.Size(544, 345)
         Me.ControlBox = False
-        Me.Controls.Add(Me.Button1)
+        Me.Controls.Add(Me.btncancelar2a)
         Me.Controls.Add(Me.btn64bits)
         Me.Controls.Add(Me.btn32bits)
         Me.Controls.Add(Me.Label1)
         Me.Controls.Add(Me.btnanterior2a)
-        Me.Controls.Add(Me.btnseguinte2)
+        Me.Controls.Add(Me.btnseguinte2a)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.Fixed3D
         Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
         Me.Name = "passo2a"
@@ -121,10 +121,10 @@ Partial Class passo2a
         Me.PerformLayout()
 
     End Sub
-    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents btncancelar2a As System.Windows.Forms.Button
     Friend WithEvents btn64bits As System.Windows.Forms.Button
     Friend WithEvents btn32bits As System.Windows.Forms.Button
     Friend WithEvents Label1 As System.Windows.Forms.Label
     Friend WithEvents btnanterior2a As System.Windows.Forms.Button
-    Friend WithEvents btnseguinte2 As System.Windows.Forms.Button
+    Friend WithEvents btnseguinte2a As System.Windows.Forms.Button
 End Class

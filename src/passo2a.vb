@@ -11,7 +11,7 @@ Public Class passo2a
     ''' <summary>
     ''' Keeps os as passo2_Load set it.
     ''' </summary>
-    Private Sub btnseguinte2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnseguinte2.Click
+    Private Sub btnseguinte2a_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnseguinte2a.Click
         passo3.Height = 1
         passo3.Width = 1
         passo3.Show()
@@ -23,7 +23,7 @@ Public Class passo2a
         Me.Hide()
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+    Private Sub btncancelar2a_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btncancelar2a.Click
 
         Dim reply = MessageBox.Show("Pretende sair do Assistente de Instalação?", "Assistente de Instalação", MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button1)
         If reply = Windows.Forms.DialogResult.Yes Then

@@ -25,7 +25,7 @@ Partial Class passo3
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(passo3))
         Me.Label4 = New System.Windows.Forms.Label
         Me.Label1 = New System.Windows.Forms.Label
-        Me.Button1 = New System.Windows.Forms.Button
+        Me.btncancelar3 = New System.Windows.Forms.Button
         Me.btninstalar3 = New System.Windows.Forms.Button
         Me.ProgressBar1 = New System.Windows.Forms.ProgressBar
         Me.lblProgress = New System.Windows.Forms.Label
@@ -53,16 +53,16 @@ Partial Class passo3
         Me.Label1.TabIndex = 13
         Me.Label1.Text = "Clique em Instalar para continuar a instalação"
         '
-        'Button1
+        'btncancelar3
         '
-        Me.Button1.BackColor = System.Drawing.Color.Transparent
-        Me.Button1.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Button1.Location = New System.Drawing.Point(459, 306)
-        Me.Button1.Name = "Button1"
-        Me.Button1.Size = New System.Drawing.Size(73, 27)
-        Me.Button1.TabIndex = 19
-        Me.Button1.Text = "Cancelar"
-        Me.Button1.UseVisualStyleBackColor = False
+        Me.btncancelar3.BackColor = System.Drawing.Color.Transparent
+        Me.btncancelar3.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.btncancelar3.Location = New System.Drawing.Point(459, 306)
+        Me.btncancelar3.Name = "btncancelar3"
+        Me.btncancelar3.Size = New System.Drawing.Size(73, 27)
+        Me.btncancelar3.TabIndex = 19
+        Me.btncancelar3.Text = "Cancelar"
+        Me.btncancelar3.UseVisualStyleBackColor = False
         '
         'btninstalar3
         '
@@ -115,7 +115,7 @@ Partial Class passo3
         Me.Controls.Add(Me.Label2)
         Me.Controls.Add(Me.lblProgress)
         Me.Controls.Add(Me.ProgressBar1)
-        Me.Controls.Add(Me.Button1)
+        Me.Controls.Add(Me.btncancelar3)
         Me.Controls.Add(Me.btninstalar3)
         Me.Controls.Add(Me.Label4)
         Me.Controls.Add(Me.Label1)
@@ -128,7 +128,7 @@ Partial Class passo3
     End Sub
     Friend WithEvents Label4 As System.Windows.Forms.Label
     Friend WithEvents Label1 As System.Windows.Forms.Label
-    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents btncancelar3 As System.Windows.Forms.Button
     Friend WithEvents btninstalar3 As System.Windows.Forms.Button
     Friend WithEvents ProgressBar1 As System.Windows.Forms.ProgressBar
     Friend WithEvents lblProgress As System.Windows.Forms.Label

@@ -132,7 +132,7 @@ Public Class passo3
 
     End Function
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+    Private Sub btncancelar3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btncancelar3.Click
         Dim result As DialogResult = MessageBox.Show("Pretende sair do Assistente de Instalação?", "Assistente de Instalação", _
                                                      MessageBoxButtons.YesNo, _
                                                      MessageBoxIcon.Question, _

@@ -59,7 +59,7 @@ Public Class Passos
         Assert.True(Forms.passo3.Visible)
         Assert.False(Forms.passo2a.Visible)
         Forms.passo2a.Show()
-        Forms.passo2a.btnseguinte2.PerformClick()
+        Forms.passo2a.btnseguinte2a.PerformClick()
         Assert.Equal(32, os)
         Assert.True(Forms.passo3.Visible)
     End Sub
@@ -99,7 +99,7 @@ Public Class Passos
         Dim passo2 = Forms.passo2
         passo2.btnoutrasopcoes.PerformClick()
         Dim passo2a = Forms.passo2a
-        Assert.Equal({"Pretende sair do Assistente de Instalação?"}, Responder(DialogResult.Yes, Sub() passo2a.Button1.PerformClick()))
+        Assert.Equal({"Pretende sair do Assistente de Instalação?"}, Responder(DialogResult.Yes, Sub() passo2a.btncancelar2a.PerformClick()))
         Assert.True(passo1.IsDisposed)
         Assert.True(passo2.IsDisposed)
         Assert.True(passo2a.IsDisposed)
