@@ -28,8 +28,8 @@ Partial Class passo2
         Me.btnanterior2 = New System.Windows.Forms.Button
         Me.btnseguinte2 = New System.Windows.Forms.Button
         Me.btnoutrasopcoes = New System.Windows.Forms.Button
-        Me.lblOSVersion = New System.Windows.Forms.Label
         Me.lblPlatform = New System.Windows.Forms.Label
+        Me.lblOSName = New System.Windows.Forms.Label
         Me.Label3 = New System.Windows.Forms.Label
         Me.Label2 = New System.Windows.Forms.Label
         Me.SuspendLayout()
@@ -87,25 +87,25 @@ Partial Class passo2
         Me.btnoutrasopcoes.Text = "Outras Opções"
         Me.btnoutrasopcoes.UseVisualStyleBackColor = True
         '
-        'lblOSVersion
-        '
-        Me.lblOSVersion.BackColor = System.Drawing.Color.Transparent
-        Me.lblOSVersion.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.lblOSVersion.Location = New System.Drawing.Point(167, 169)
-        Me.lblOSVersion.Name = "lblOSVersion"
-        Me.lblOSVersion.Size = New System.Drawing.Size(367, 31)
-        Me.lblOSVersion.TabIndex = 14
-        Me.lblOSVersion.Text = "OS Version"
-        '
         'lblPlatform
         '
         Me.lblPlatform.BackColor = System.Drawing.Color.Transparent
         Me.lblPlatform.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.lblPlatform.Location = New System.Drawing.Point(167, 123)
+        Me.lblPlatform.Location = New System.Drawing.Point(167, 169)
         Me.lblPlatform.Name = "lblPlatform"
-        Me.lblPlatform.Size = New System.Drawing.Size(367, 32)
-        Me.lblPlatform.TabIndex = 16
-        Me.lblPlatform.Text = "Platform"
+        Me.lblPlatform.Size = New System.Drawing.Size(367, 31)
+        Me.lblPlatform.TabIndex = 14
+        Me.lblPlatform.Text = "OS Version"
+        '
+        'lblOSName
+        '
+        Me.lblOSName.BackColor = System.Drawing.Color.Transparent
+        Me.lblOSName.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblOSName.Location = New System.Drawing.Point(167, 123)
+        Me.lblOSName.Name = "lblOSName"
+        Me.lblOSName.Size = New System.Drawing.Size(367, 32)
+        Me.lblOSName.TabIndex = 16
+        Me.lblOSName.Text = "Platform"
         '
         'Label3
         '
@@ -140,8 +140,8 @@ Partial Class passo2
         Me.Controls.Add(Me.btnanterior2)
         Me.Controls.Add(Me.btnseguinte2)
         Me.Controls.Add(Me.btnoutrasopcoes)
-        Me.Controls.Add(Me.lblOSVersion)
         Me.Controls.Add(Me.lblPlatform)
+        Me.Controls.Add(Me.lblOSName)
         Me.Controls.Add(Me.Label3)
         Me.Controls.Add(Me.Label2)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.Fixed3D
@@ -156,8 +156,8 @@ Partial Class passo2
     Friend WithEvents btnanterior2 As System.Windows.Forms.Button
     Friend WithEvents btnseguinte2 As System.Windows.Forms.Button
     Friend WithEvents btnoutrasopcoes As System.Windows.Forms.Button
-    Friend WithEvents lblOSVersion As System.Windows.Forms.Label
     Friend WithEvents lblPlatform As System.Windows.Forms.Label
+    Friend WithEvents lblOSName As System.Windows.Forms.Label
     Friend WithEvents Label3 As System.Windows.Forms.Label
     Friend WithEvents Label2 As System.Windows.Forms.Label
 End Class

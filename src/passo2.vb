@@ -19,8 +19,8 @@ Public Class passo2
     End Function
 
     Private Sub passo2_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        lblPlatform.Text = My.Computer.Info.OSFullName
-        lblOSVersion.Text = GetWindowsRunningMode() & " bits"
+        lblOSName.Text = My.Computer.Info.OSFullName
+        lblPlatform.Text = GetWindowsRunningMode() & " bits"
 
         ' Default platform choice; passo2a replaces os only when the user presses 32 or 64.
         os = GetWindowsRunningMode()
@@ -70,7 +70,7 @@ Public Class passo2
 
     End Sub
 
-    Private Sub lblPlatform_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lblPlatform.Click
+    Private Sub lblOSName_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lblOSName.Click
 
     End Sub
 End Class

@@ -44,8 +44,8 @@ Public Class Passos
     <Fact>
     Public Sub Detect_Passo2ShowsSystemAndBitsAndSetsOs()
         Forms.passo2.Show()
-        Assert.Equal(New Microsoft.VisualBasic.Devices.ComputerInfo().OSFullName, Forms.passo2.lblPlatform.Text)
-        Assert.Equal(If(Environment.Is64BitOperatingSystem, 64, 32) & " bits", Forms.passo2.lblOSVersion.Text)
+        Assert.Equal(New Microsoft.VisualBasic.Devices.ComputerInfo().OSFullName, Forms.passo2.lblOSName.Text)
+        Assert.Equal(If(Environment.Is64BitOperatingSystem, 64, 32) & " bits", Forms.passo2.lblPlatform.Text)
         Assert.Equal(If(Environment.Is64BitOperatingSystem, 64, 32), os)
     End Sub
 
