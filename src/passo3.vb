@@ -1,4 +1,3 @@
-Imports System.Threading
 Imports System.Net
 Imports System
 Imports System.IO
@@ -29,8 +28,8 @@ Public Class passo3
         If os = 32 Then
 
             Dim siteUrlsf As String = If(Environment.GetEnvironmentVariable("repositorio"), "https://downloads.example/repositorio/downloads/") & "SafeSign32.exe"
-            Dim apps As String = Environment.GetEnvironmentVariable("tmp")
-            Dim apps1 As String = Environment.GetEnvironmentVariable("programfiles")
+            Dim tmpFolder As String = Environment.GetEnvironmentVariable("tmp")
+            Dim programFilesFolder As String = Environment.GetEnvironmentVariable("programfiles")
             Dim partesUrl As String() = siteUrlsf.Split("/"c)
             Dim fileNamesf As String = partesUrl(partesUrl.Length - 1)
             Dim client As New WebClient()
@@ -39,7 +38,7 @@ Public Class passo3
             btninstalar3.Enabled = False
 
 
-            If Directory.Exists(apps) = False Then
+            If Directory.Exists(tmpFolder) = False Then
                 MessageBox.Show("Erro no URL, por favor, contacte a PrideLix", "Erro", MessageBoxButtons.OK,   _
         MessageBoxIcon.Error)
                 client.Dispose()
@@ -48,15 +47,15 @@ Public Class passo3
 
                 Try
                     _Downloader = New WebFileDownloader
-                    client.DownloadFileAsync(New Uri(siteUrlsf), apps & "\" & fileNamesf)
+                    client.DownloadFileAsync(New Uri(siteUrlsf), tmpFolder & "\" & fileNamesf)
                     _Downloader.DownloadFileWithProgress(siteUrlsf, fileNamesf)
 
                     Do While client.IsBusy                                                   'wait for the whole file
                         Application.DoEvents()
                     Loop
 
-                    Process.Start(apps & "\" & fileNamesf).WaitForExit()                     'after download run file
-                    Shell(apps1 & "\A.E.T. Europe B.V\SafeSign\tokencontrol.exe", AppWinStyle.MaximizedFocus)
+                    Process.Start(tmpFolder & "\" & fileNamesf).WaitForExit()                'after download run file
+                    Shell(programFilesFolder & "\A.E.T. Europe B.V\SafeSign\tokencontrol.exe", AppWinStyle.MaximizedFocus)
 
                 Catch ex As Exception
                     MessageBox.Show("Erro: " & ex.Message)
@@ -71,8 +70,8 @@ Public Class passo3
 
 
             Dim siteUrlsf2 As String = If(Environment.GetEnvironmentVariable("repositorio"), "https://downloads.example/repositorio/downloads/") & "SafeSign64.exe"
-            Dim apps1 As String = Environment.GetEnvironmentVariable("tmp")
-            Dim apps2 As String = Environment.GetEnvironmentVariable("programfiles")
+            Dim tmpFolder2 As String = Environment.GetEnvironmentVariable("tmp")
+            Dim programFilesFolder2 As String = Environment.GetEnvironmentVariable("programfiles")
             Dim partesUrl2 As String() = siteUrlsf2.Split("/"c)
             Dim fileNamesf2 As String = partesUrl2(partesUrl2.Length - 1)
             Dim client2 As New WebClient()
@@ -81,7 +80,7 @@ Public Class passo3
             btninstalar3.Enabled = False
 
 
-            If Directory.Exists(apps1) = False Then
+            If Directory.Exists(tmpFolder2) = False Then
                 MessageBox.Show("Erro no URL, por favor, contacte a PrideLix", "Erro", MessageBoxButtons.OK,   _
         MessageBoxIcon.Error)
                 client2.Dispose()
@@ -91,15 +90,15 @@ Public Class passo3
 
                 Try
                     _Downloader = New WebFileDownloader
-                    client2.DownloadFileAsync(New Uri(siteUrlsf2), apps1 & "\" & fileNamesf2)
+                    client2.DownloadFileAsync(New Uri(siteUrlsf2), tmpFolder2 & "\" & fileNamesf2)
                     _Downloader.DownloadFileWithProgress(siteUrlsf2, fileNamesf2)
 
                     Do While client2.IsBusy                                                  'wait for the whole file
                         Application.DoEvents()
                     Loop
 
-                    Process.Start(apps1 & "\" & fileNamesf2).WaitForExit()                   'after download run file
-                    Shell(apps2 & "\A.E.T. Europe B.V\SafeSign\tokencontrol.exe", AppWinStyle.MaximizedFocus)
+                    Process.Start(tmpFolder2 & "\" & fileNamesf2).WaitForExit()              'after download run file
+                    Shell(programFilesFolder2 & "\A.E.T. Europe B.V\SafeSign\tokencontrol.exe", AppWinStyle.MaximizedFocus)
 
                 Catch ex As Exception
                     MessageBox.Show("Erro: " & ex.Message)
